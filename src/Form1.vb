@@ -145,6 +145,7 @@ Public Class Form1
     End Sub
 
     Private Sub ÇIKIŞToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ÇIKIŞToolStripMenuItem.Click
+        NotifyIcon1.Dispose()
         End
         My.Settings.label = Label2.Text
         My.Settings.Save()
