@@ -178,7 +178,6 @@ Public Class Form1Tests
         Dim form = Start("1", gif)
         form.Label2.Text = otherGif
         form.Close()
-        Pump(200)
         MastGif.My.Settings.Reload()
         Assert.Equal(otherGif, MastGif.My.Settings.label)
     End Sub
