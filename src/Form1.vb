@@ -60,7 +60,7 @@ Public Class Form1
                     If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                         My.Computer.FileSystem.CreateDirectory(Application.StartupPath & "\Hareketli Resimler")
                         OpenFileDialog1.InitialDirectory = (Application.StartupPath & "\Hareketli Resimler")
-                        PictureBox1.Image = New Bitmap(OpenFileDialog1.OpenFile)
+                        PictureBox1.Image = New Bitmap(OpenFileDialog1.FileName)
                         Label2.Text = OpenFileDialog1.FileName
                         My.Settings.label = Label2.Text
                         My.Settings.Save()
@@ -68,7 +68,7 @@ Public Class Form1
                 End Try
             Else
                 If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                    PictureBox1.Image = New Bitmap(OpenFileDialog1.OpenFile)
+                    PictureBox1.Image = New Bitmap(OpenFileDialog1.FileName)
                     Label2.Text = OpenFileDialog1.FileName
                     My.Settings.label = Label2.Text
                     My.Settings.Save()
@@ -137,7 +137,9 @@ Public Class Form1
 
     Private Sub GİFİDEĞİŞTİRToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GİFİDEĞİŞTİRToolStripMenuItem.Click
         If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            PictureBox1.Image = New Bitmap(OpenFileDialog1.OpenFile)
+            Dim eskiResim As Image = PictureBox1.Image
+            PictureBox1.Image = New Bitmap(OpenFileDialog1.FileName)
+            If eskiResim IsNot Nothing Then eskiResim.Dispose()
             Label2.Text = OpenFileDialog1.FileName
             My.Settings.label = Label2.Text
             My.Settings.Save()
@@ -146,9 +148,9 @@ Public Class Form1
 
     Private Sub ÇIKIŞToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ÇIKIŞToolStripMenuItem.Click
         NotifyIcon1.Dispose()
-        End
         My.Settings.label = Label2.Text
         My.Settings.Save()
+        End
     End Sub
 
     Private Sub AYARLARToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AYARLARToolStripMenuItem.Click
@@ -164,5 +166,7 @@ Public Class Form1
     ''' </summary>
     Private Sub OpenFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
         Timer3.Start()
+        DURDURToolStripMenuItem.Visible = True
+        BAŞLATToolStripMenuItem.Visible = False
     End Sub
 End Class
