@@ -1,7 +1,7 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The jobs of ../shared/JOBS.md, through Form1's default instance, the one that My.Application starts.
+''' The program's jobs, through Form1's default instance, the one that My.Application starts.
 ''' </summary>
 Public Class Form1Tests
     Implements IDisposable
